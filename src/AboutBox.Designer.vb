@@ -1,17 +1,6 @@
 Partial Class AboutBox
     Inherits System.Windows.Forms.Form
 
-    'Form overrides dispose to clean up the component list.
-    Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
-        If Disposing Then
-            If Not components Is Nothing Then
-                components.Dispose()
-            End If
-        End If
-        MyBase.Dispose(Disposing)
-    End Sub
-
-    Private components As System.ComponentModel.IContainer
     Public TitleLabel As System.Windows.Forms.Label
     Public DescriptionLabel As System.Windows.Forms.Label
     'NOTE: The following procedure is required by the Windows Form Designer
