@@ -478,10 +478,10 @@ Partial Module nag_declarations
     End Structure
     Public Enum Nag_QuadType
         Nag_Quad_Gauss_Legendre = 2710
-        Nag_Quad_Gauss_Jacobi = 2710
-        Nag_Quad_Gauss_Jacobi_Adjusted = 2710
-        Nag_Quad_Gauss_Exponential = 2715
-        Nag_Quad_Gauss_Exponential_Adjusted = 2715
+        Nag_Quad_Gauss_Jacobi = 2711
+        Nag_Quad_Gauss_Jacobi_Adjusted = 2711
+        Nag_Quad_Gauss_Exponential = 2712
+        Nag_Quad_Gauss_Exponential_Adjusted = 2712
         Nag_Quad_Gauss_Laguerre = 2713
         Nag_Quad_Gauss_Laguerre_Adjusted = 2713
         Nag_Quad_Gauss_Hermite = 2714
