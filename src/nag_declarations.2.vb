@@ -221,8 +221,8 @@ Partial Module nag_declarations
         Dim alter_g As Nag_Boolean 'Nag_Boolean
         Dim sophist As Nag_Boolean 'Nag_Boolean
         Dim vectol As Nag_Boolean 'Nag_Boolean
-        Dim a_tol As nint
-        Dim rtol As nint
+        Dim a_tol As IntPtr
+        Dim rtol As IntPtr
         Dim crit As Nag_Boolean 'Nag_Boolean
         Dim tcrit As Double
         Dim one_step As Nag_Boolean 'Nag_Boolean
@@ -238,20 +238,20 @@ Partial Module nag_declarations
         Dim nfail As Integer
         Dim ord_last As Integer
         Dim ord_next As Integer
-        Dim events As nint
-        Dim resids As nint
-        Dim yp As nint
-        Dim yy As nint
-        Dim p As nint
-        Dim phi As nint
+        Dim events As IntPtr
+        Dim resids As IntPtr
+        Dim yp As IntPtr
+        Dim yy As IntPtr
+        Dim p As IntPtr
+        Dim phi As IntPtr
         Dim qwc_state As Integer
         Dim qfc_state As Integer
-        Dim giwork As nint
-        Dim siwork As nint
-        Dim w As nint
-        Dim gwork As nint
-        Dim swork As nint
-        Dim free As nint
+        Dim giwork As IntPtr
+        Dim siwork As IntPtr
+        Dim w As IntPtr
+        Dim gwork As IntPtr
+        Dim swork As IntPtr
+        Dim free As IntPtr
         Dim index As Integer
         Dim type As Integer
         Dim ad02qf As Nag_ad02 'Nag_ad02
@@ -268,11 +268,11 @@ Partial Module nag_declarations
     End Structure
     ''' <summary>
     ''' Uses sequential layout as well: each field's position and width decide where the native side
-    ''' finds it. Keep the order and the Integer, Double and nint types exactly as declared.
+    ''' finds it. Keep the order and the Integer, Double and IntPtr types exactly as declared.
     ''' </summary>
     Public Structure Nag_ODE_RK
-        Dim free As nint
-        Dim work As nint
+        Dim free As IntPtr
+        Dim work As IntPtr
         Dim ad02pd As Nag_ad02pd 'Nag_ad02pd
         Dim bd02pd As Nag_bd02pd 'Nag_bd02pd
         Dim cd02pd As Nag_cd02pd 'Nag_cd02pd
@@ -308,7 +308,7 @@ Partial Module nag_declarations
         Dim waste As Double
         Dim stpsok As Integer
         Dim hnext As Double
-        Dim wrkint As nint
+        Dim wrkint As IntPtr
         Dim save_nwant As Integer
     End Structure
     Public Enum Nag_ObserverForm
@@ -453,28 +453,28 @@ Partial Module nag_declarations
         Nag_TukeyFun = 1383
     End Enum
     ''' <summary>
-    ''' The two counts come first and the four nint fields follow. Keep this order, because the
+    ''' The two counts come first and the four IntPtr fields follow. Keep this order, because the
     ''' progress data is read back by field offset.
     ''' </summary>
     Public Structure Nag_QuadProgress
         Dim num_subint As Integer
         Dim fun_count As Integer
-        Dim sub_int_beg_pts As nint
-        Dim sub_int_end_pts As nint
-        Dim sub_int_result As nint
-        Dim sub_int_error As nint
+        Dim sub_int_beg_pts As IntPtr
+        Dim sub_int_end_pts As IntPtr
+        Dim sub_int_result As IntPtr
+        Dim sub_int_error As IntPtr
     End Structure
     ''' <summary>
-    ''' The three Integer counts precede the three nint fields. As with the other records, the field
+    ''' The three Integer counts precede the three IntPtr fields. As with the other records, the field
     ''' order is part of the contract with the native code.
     ''' </summary>
     Public Structure Nag_QuadSubProgress
         Dim intervals As Integer
         Dim fun_count As Integer
         Dim subints_per_interval As Integer
-        Dim interval_error As nint
-        Dim interval_result As nint
-        Dim interval_flag As nint
+        Dim interval_error As IntPtr
+        Dim interval_result As IntPtr
+        Dim interval_flag As IntPtr
     End Structure
     Public Enum Nag_QuadType
         Nag_Quad_Gauss_Legendre = 2710
@@ -612,14 +612,14 @@ Partial Module nag_declarations
         Dim m As Integer 'Integer
         Dim n As Integer 'Integer
         Dim numinf As Integer 'Integer
-        Dim x As nint 'double *
+        Dim x As IntPtr 'double *
         Dim f As Double 'double
         Dim objf As Double 'double
-        Dim g As nint 'double *
-        Dim diagt As nint 'double *
-        Dim fvec As nint 'double *
-        Dim fjac As nint 'double *
-        Dim conjac As nint 'double *
+        Dim g As IntPtr 'double *
+        Dim diagt As IntPtr 'double *
+        Dim fvec As IntPtr 'double *
+        Dim fjac As IntPtr 'double *
+        Dim conjac As IntPtr 'double *
         Dim tdj As Integer 'Integer
         Dim tdconjac As Integer 'Integer
         Dim dnstep As Double 'double
@@ -638,11 +638,11 @@ Partial Module nag_declarations
         Dim qp_not_feasible As Nag_Boolean 'Nag_Boolean
         Dim step_limit_exceeded As Nag_Boolean 'Nag_Boolean
         Dim refactor As Nag_Boolean 'Nag_Boolean
-        Dim mgrmsg As nint
+        Dim mgrmsg As IntPtr
         Dim norm_nlnviol As Double 'double
         Dim grade As Integer 'Integer
-        Dim s As nint 'double *
-        Dim state As nint 'Integer *
+        Dim s As IntPtr 'double *
+        Dim state As IntPtr 'Integer *
         Dim iter As Integer 'Integer
         Dim major_iter As Integer 'Integer
         Dim minor_iter As Integer 'Integer
@@ -653,7 +653,7 @@ Partial Module nag_declarations
         Dim itn As Integer 'Integer
         Dim nf As Integer 'Integer
         Dim nctotal As Integer 'Integer
-        Dim lncons_val As nint 'double *
+        Dim lncons_val As IntPtr 'double *
         Dim major_iter_soln As Nag_Boolean 'Nag_Boolean
         Dim local_search As Nag_Boolean 'Nag_Boolean
         Dim nclin As Integer 'Integer
@@ -666,10 +666,10 @@ Partial Module nag_declarations
         Dim bnd As Integer 'Integer
         Dim lin As Integer 'Integer
         Dim nln As Integer 'Integer
-        Dim t As nint 'double *
+        Dim t As IntPtr 'double *
         Dim tdt As Integer 'Integer
-        Dim r As nint 'double *
-        Dim diagr As nint 'double *
+        Dim r As IntPtr 'double *
+        Dim diagr As IntPtr 'double *
         Dim tdr As Integer 'Integer
         Dim nart As Integer 'Integer
         Dim nartm As Integer 'Integer
@@ -683,15 +683,15 @@ Partial Module nag_declarations
         Dim condr As Double 'double
         Dim rzz As Double 'double
         Dim rset As Nag_Boolean 'Nag_Boolean
-        Dim ax As nint 'double *
-        Dim cx As nint 'double *
+        Dim ax As IntPtr 'double *
+        Dim cx As IntPtr 'double *
         Dim nrank As Integer 'Integer
         Dim nfixed As Integer 'Integer
-        Dim kx As nint 'Integer *
-        Dim kactive As nint 'Integer *
-        Dim lambda As nint 'double *
-        Dim bclambda As nint 'double *
-        Dim gq As nint 'double *
+        Dim kx As IntPtr 'Integer *
+        Dim kactive As IntPtr 'Integer *
+        Dim lambda As IntPtr 'double *
+        Dim bclambda As IntPtr 'double *
+        Dim gq As IntPtr 'double *
         Dim jmax As Integer 'Integer
         Dim errmax As Double 'double
         Dim moved As Nag_Boolean 'Nag_Boolean
@@ -699,24 +699,24 @@ Partial Module nag_declarations
         Dim feasible As Nag_Boolean 'Nag_Boolean
         Dim rowerr As Nag_Boolean 'Nag_Boolean
         Dim first As Nag_Boolean 'Nag_Boolean
-        Dim bl As nint 'double *
-        Dim bu As nint 'double *
+        Dim bl As IntPtr 'double *
+        Dim bu As IntPtr 'double *
         ''' <summary>
         ''' Holds a Nag_EndState code. In a zeroed structure this field is 0 until something writes
         ''' it.
         ''' </summary>
         Dim endstate As Nag_EndState 'Nag_EndState
-        Dim gprint As nint 'double *
+        Dim gprint As IntPtr 'double *
         Dim fmin As Double 'double
         Dim fmax As Double 'double
-        Dim simplex As nint 'double *
-        Dim prbtyp As nint 'Integer *
+        Dim simplex As IntPtr 'double *
+        Dim prbtyp As IntPtr 'Integer *
         Dim tdfjac As Integer 'Integer
         Dim col As Nag_Boolean 'Nag_Boolean
         Dim index As Integer 'Integer
-        Dim dnname As nint 'Integer *
-        Dim key As nint 'Integer *
-        Dim sstate As nint
+        Dim dnname As IntPtr 'Integer *
+        Dim key As IntPtr 'Integer *
+        Dim sstate As IntPtr
         Dim val As Double 'double
         Dim blo As Double 'double
         Dim bup As Double 'double
@@ -740,7 +740,7 @@ Partial Module nag_declarations
         Dim nnodes As Integer 'Integer
         Dim node_num As Integer 'Integer
         Dim parent_node As Integer 'Integer
-        Dim crnames As nint
+        Dim crnames As IntPtr
         ''' <summary>
         ''' In a zeroed structure this field is 0. That is not Nag_NS_NotSet, which is 1590, and it
         ''' is not any other Nag_NodeStatus member.
