@@ -8,7 +8,7 @@ Partial Module nag_declarations
     ''' Renaming a member is harmless, but changing its value changes what the library is asked to
     ''' do. The order in which members are declared has no effect.
     ''' </summary>
-    Public Enum Nag_InitVeenumtype
+    Public Enum Nag_InitVecType
         Nag_NoVec = 1040
         Nag_UserVec = 1041
     End Enum
