@@ -2,21 +2,17 @@ Option Strict Off
 Option Explicit On
 
 Partial Module nag_declarations
-    ''' <summary>
-    ''' This is the same Double as Math.PI. The 17 significant digits make the literal convert to
-    ''' exactly that value.
-    ''' </summary>
     Public Function nag_pi() As Double
 
-        nag_pi = 3.1415926535897931
+        nag_pi = Math.PI
 
     End Function
     ''' <summary>
-    ''' This returns the same value as nag_pi, so change both together.
+    ''' This returns nag_pi.
     ''' </summary>
     Public Function x01aac() As Double
 
-        x01aac = 3.1415926535897931
+        x01aac = nag_pi()
 
     End Function
     ''' <summary>
@@ -29,11 +25,11 @@ Partial Module nag_declarations
 
     End Function
     ''' <summary>
-    ''' This returns the same value as nag_euler_constant, so change both together.
+    ''' This returns nag_euler_constant.
     ''' </summary>
     Public Function x01abc() As Double
 
-        x01abc = 0.57721566490153287
+        x01abc = nag_euler_constant()
 
     End Function
     ''' <summary>
@@ -42,15 +38,15 @@ Partial Module nag_declarations
     ''' </summary>
     Public Function nag_max_integer() As Integer
 
-        nag_max_integer = 2147483647
+        nag_max_integer = Integer.MaxValue
 
     End Function
     ''' <summary>
-    ''' This returns the same value as nag_max_integer, so change both together.
+    ''' This returns nag_max_integer.
     ''' </summary>
     Public Function x02bbc() As Integer
 
-        x02bbc = 2147483647
+        x02bbc = nag_max_integer()
 
     End Function
     ''' <summary>
@@ -63,11 +59,11 @@ Partial Module nag_declarations
 
     End Function
     ''' <summary>
-    ''' This returns the same value as nag_decimal_digits, so change both together.
+    ''' This returns nag_decimal_digits.
     ''' </summary>
     Public Function x02bec() As Integer
 
-        x02bec = 15
+        x02bec = nag_decimal_digits()
 
     End Function
     ''' <summary>
@@ -79,11 +75,11 @@ Partial Module nag_declarations
 
     End Function
     ''' <summary>
-    ''' This returns the same value as nag_real_base, so change both together.
+    ''' This returns nag_real_base.
     ''' </summary>
     Public Function x02bhc() As Integer
 
-        x02bhc = 2
+        x02bhc = nag_real_base()
 
     End Function
     ''' <summary>
@@ -96,11 +92,11 @@ Partial Module nag_declarations
 
     End Function
     ''' <summary>
-    ''' This returns the same value as nag_real_base_digits, so change both together.
+    ''' This returns nag_real_base_digits.
     ''' </summary>
     Public Function x02bjc() As Integer
 
-        x02bjc = 53
+        x02bjc = nag_real_base_digits()
 
     End Function
     ''' <summary>
@@ -113,11 +109,11 @@ Partial Module nag_declarations
 
     End Function
     ''' <summary>
-    ''' This returns the same value as nag_real_min_exponent, so change both together.
+    ''' This returns nag_real_min_exponent.
     ''' </summary>
     Public Function x02bkc() As Integer
 
-        x02bkc = -1021
+        x02bkc = nag_real_min_exponent()
 
     End Function
     ''' <summary>
